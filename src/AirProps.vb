@@ -411,10 +411,10 @@ Module AirProps
         ' Pr is dimensionless, so it is only rounded.
         Pr = Math.Round(Pr1 - (T1 - T) * (Pr1 - Pr2) / (T1 - T2), 3)
 
-        ' B = round(1000 / T, 2) * 10 - 3. Example at T = 300: 1000 / 300 = 3.333, which rounds to
-        ' 3.33, giving 33.3 - 3 = 30.3. The rounding to 2 places limits B to steps of 0.1. The /
-        ' here is floating-point division, so T = 0 gives an infinite B rather than an exception.
-        B = Math.Round(1000 / T, 2) * 10 - 3
+        ' B = round(1000 / T, 2) * 10 ^ -3, about 1/T. Example at T = 300: 1000 / 300 = 3.333, which
+        ' rounds to 3.33, giving 0.00333 1/K. The rounding to 2 places limits B to steps of 0.00001.
+        ' The / here is floating-point division, so T = 0 gives an infinite B rather than an exception.
+        B = Math.Round(1000 / T, 2) * 10 ^ -3
     End Sub
 
 #End Region

@@ -31,4 +31,10 @@ Public Class AirPropsTests
         Assert.Equal(0.814, Pr, 6)
     End Sub
 
+    <Fact>
+    Public Sub ExpansionCoefficientIsAboutOneOverT()
+        AirProps.Air(300, rho, cp, mu, nu, k, a, Pr, B)
+        Assert.Equal(0.00333, B, 8)
+    End Sub
+
 End Class
