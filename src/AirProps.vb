@@ -78,7 +78,7 @@ Module AirProps
         Dim T1, T2 As Double
 
         ' The starting bracket is 3000–2500, and it is used unchanged for any T above 2500.
-        rho1 = 0.1335 : rho2 = 0.1389 : T1 = 3000 : T2 = 2500
+        rho1 = 0.1135 : rho2 = 0.1389 : T1 = 3000 : T2 = 2500
         cp1 = 2.726 : cp2 = 1.665
         mu1 = 955 : mu2 = 818
         nu1 = 841 : nu2 = 589
@@ -91,7 +91,7 @@ Module AirProps
         ' must equal the next block's threshold, or the bracket will not enclose T. When T sits
         ' exactly on a row, that row ends up as T1, so the result is the row value itself.
         If T <= 2500 Then
-            rho1 = rho2 : rho2 = 0.1488 : T1 = T2 : T2 = 2400
+            rho1 = rho2 : rho2 = 0.1448 : T1 = T2 : T2 = 2400
             cp1 = cp2 : cp2 = 1.558
             mu1 = mu2 : mu2 = 792
             nu1 = nu2 : nu2 = 547

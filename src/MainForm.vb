@@ -82,10 +82,13 @@ Public Class MainForm
             Return
         End If
 
-        ' Text such as "-" or "." passes the key filter, but Double.Parse throws on it.
-        T_in = toKelvin(Double.Parse(AirTempTextBox.Text)) 'T temp are in kelvin
+        ' Text such as "-" or "." passes the key filter but is no number, so it is treated as blank.
+        If Not (Double.TryParse(AirTempTextBox.Text, T_in) And Double.TryParse(AirSpeedTextBox.Text, V_in)) Then
+            Return
+        End If
+        T_in = toKelvin(T_in) 'T temp are in kelvin
 
-        V_in = MilesPerHourToMeterPerSecond(Double.Parse(AirSpeedTextBox.Text))
+        V_in = MilesPerHourToMeterPerSecond(V_in)
 
 
         If WaterRadio.Checked = True Then
@@ -165,7 +168,7 @@ Public Class MainForm
                 ' T_FC stays 0 unless the mixed regime is ever reached; 0 is what shows "N/A".
                 T_FC = T_in + q_forced * R_convf
             End If
-            iterstring = {"Forced Iteration ", iter.ToString, ": T_solved = ", T_F2.ToString, "\n"}
+            iterstring = {"Forced Iteration ", iter.ToString, ": T_solved = ", T_F2.ToString, vbLf}
             Console.Write(String.Join("", iterstring))
             Console.WriteLine()
             iter = iter + 1
@@ -195,11 +198,11 @@ Public Class MainForm
             R_beanie = (1 / (D / 2) - 1 / (D / 2 + dr)) / (4 * Math.PI * k_beanie)
             R_convf = 1 / (h_cbeanie * 4 * Math.PI * D ^ 2 / 4)
 
-            q_beanie = (T_core - T_in) / (R_cond / 2 + R_convf / 2 + R_beanie / 2)
+            q_beanie = (T_core - T_in) / (R_cond + R_convf + R_beanie)
             ' The surface temperature here is under the beanie, so it is found from the core side
             ' through the tissue resistance.
             T_F3 = T_core - q_beanie * R_cond
-            iterstring = {"Beanie Iteration ", iter.ToString, ": T_solved = ", T_F3.ToString, "\n"}
+            iterstring = {"Beanie Iteration ", iter.ToString, ": T_solved = ", T_F3.ToString, vbLf}
             Console.Write(String.Join("", iterstring))
             Console.WriteLine()
             iter = iter + 1

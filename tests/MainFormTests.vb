@@ -28,7 +28,7 @@ Public Class MainFormTests
             Assert.Equal("92.5", form.FreeConvectionTextBox.Text)
             Assert.Equal("80.8", form.ForcedConvectionTextBox.Text)
             Assert.Equal("N/A", form.CombinedFreeForcedTextBox.Text)
-            Assert.Equal("89.7", form.BeanieTextBox.Text)
+            Assert.Equal("93.2", form.BeanieTextBox.Text)
         End Using
     End Sub
 
@@ -44,7 +44,7 @@ Public Class MainFormTests
         Using form As MainForm = Calculated("10", "14")
             form.BlubberRadio.PerformClick()
             Assert.Equal("84.4", form.FreeConvectionTextBox.Text)
-            Assert.Equal("75.4", form.BeanieTextBox.Text)
+            Assert.Equal("86.1", form.BeanieTextBox.Text)
         End Using
     End Sub
 
@@ -63,13 +63,19 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub BlankBoxLeavesOutputsAsTheyWere()
+    Public Sub BlankOrUnreadableBoxLeavesOutputsAsTheyWere()
         Using form As MainForm = Calculated("10", "14")
             form.AirSpeedTextBox.Text = "1"
             form.AirTempTextBox.Text = ""
             form.CalculateButton.PerformClick()
             Assert.Equal("92.5", form.FreeConvectionTextBox.Text)
             Assert.Equal("N/A", form.CombinedFreeForcedTextBox.Text)
+            form.AirTempTextBox.Text = "-"
+            form.CalculateButton.PerformClick()
+            form.AirSpeedTextBox.Text = "."
+            form.AirTempTextBox.Text = "14"
+            form.SkinRadio.PerformClick()
+            Assert.Equal("92.5", form.FreeConvectionTextBox.Text)
         End Using
     End Sub
 
