@@ -14,6 +14,7 @@ Public Class AirPropsTests
         Assert.Equal(0.0263, k, 6)
         Assert.Equal(0.0000225, a, 10)
         Assert.Equal(0.707, Pr, 6)
+        Assert.Equal(0.00333, B, 8)
     End Sub
 
     <Fact>
@@ -29,12 +30,6 @@ Public Class AirPropsTests
         AirProps.Air(50, rho, cp, mu, nu, k, a, Pr, B)
         Assert.Equal(4.776, rho, 4)
         Assert.Equal(0.814, Pr, 6)
-    End Sub
-
-    <Fact>
-    Public Sub ExpansionCoefficientIsAboutOneOverT()
-        AirProps.Air(300, rho, cp, mu, nu, k, a, Pr, B)
-        Assert.Equal(0.00333, B, 8)
     End Sub
 
 End Class
