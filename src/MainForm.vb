@@ -75,8 +75,6 @@ Public Class MainForm
         T_FC = 0
         max_iter = 25
 
-        Dim iterstring() As String
-
         ' With either box blank, the outputs keep their previous values.
         If (AirTempTextBox.Text = "" Or AirSpeedTextBox.Text = "") Then 'if either box during runtime is blank just return and wait for text
             Return
@@ -129,9 +127,7 @@ Public Class MainForm
 
             q_free = (T_core - T_in) / (R_cond + R_convf)
             T_F1 = T_in + q_free * R_convf
-            iterstring = {"Free Iteration " + iter.ToString + ": T_solved = " + T_F1.ToString}
-            Console.Write(String.Join(" ", iterstring))
-            Console.WriteLine()
+            Console.WriteLine("Free Iteration " + iter.ToString + ": T_solved = " + T_F1.ToString)
             iter = iter + 1
         Loop
         FreeConvectionTextBox.Text = Math.Round(toFahrenheit(T_F1), 1)
@@ -168,9 +164,7 @@ Public Class MainForm
                 ' T_FC stays 0 unless the mixed regime is ever reached; 0 is what shows "N/A".
                 T_FC = T_in + q_forced * R_convf
             End If
-            iterstring = {"Forced Iteration ", iter.ToString, ": T_solved = ", T_F2.ToString, vbLf}
-            Console.Write(String.Join("", iterstring))
-            Console.WriteLine()
+            Console.WriteLine("Forced Iteration " + iter.ToString + ": T_solved = " + T_F2.ToString + vbLf)
             iter = iter + 1
         Loop
         ForcedConvectionTextBox.Text = Math.Round(toFahrenheit(T_F2), 1)
@@ -202,9 +196,7 @@ Public Class MainForm
             ' The surface temperature here is under the beanie, so it is found from the core side
             ' through the tissue resistance.
             T_F3 = T_core - q_beanie * R_cond
-            iterstring = {"Beanie Iteration ", iter.ToString, ": T_solved = ", T_F3.ToString, vbLf}
-            Console.Write(String.Join("", iterstring))
-            Console.WriteLine()
+            Console.WriteLine("Beanie Iteration " + iter.ToString + ": T_solved = " + T_F3.ToString + vbLf)
             iter = iter + 1
         Loop
         BeanieTextBox.Text = Math.Round(toFahrenheit(T_F3), 1)
