@@ -210,7 +210,7 @@ Public Class MainForm
 
     Function toKelvin(ByVal fahrenheit As Double) As Double
         ' Example: 14 °F becomes 263 K.
-        Return 0.5555555555555556 * (fahrenheit - 32) + 273
+        Return 5 / 9 * (fahrenheit - 32) + 273
     End Function
 
     Function MilesPerHourToMeterPerSecond(ByVal mph As Double) As Double
