@@ -56,7 +56,7 @@ Public Class MainForm
         Dim iter, max_iter As Integer
 
         Dim T_in, k_x, V_in, D, dr, T_core As Double
-        Dim T_F1, T_F2, T_F3, T_FC, T_F1_last As Double
+        Dim T_F1, T_F2, T_F3, T_FC, T_F_last As Double
         Dim Ra, Nu_free, h_c1, R_cond, R_convf, q_free As Double
         Dim Re, Nu_f, h_c2, Gr, q_forced As Double
         Dim Re_b, Nu_beanie, h_cbeanie, R_beanie, q_beanie As Double
@@ -108,14 +108,14 @@ Public Class MainForm
         '1 - Free Convection
 
         iter = 0
-        T_F1_last = 0
-        Do While Math.Abs(T_F1_last - T_F1) > 1 And iter < max_iter
-            T_F1_last = T_F1
-            AirProps.Air(T_F1_last, rho_s1, cp_s1, mu_s1, nu_s1, k_s1, alpha_s1, Pr_s1, beta_s1)
+        T_F_last = 0
+        Do While Math.Abs(T_F_last - T_F1) > 1 And iter < max_iter
+            T_F_last = T_F1
+            AirProps.Air(T_F_last, rho_s1, cp_s1, mu_s1, nu_s1, k_s1, alpha_s1, Pr_s1, beta_s1)
             AirProps.Air(T_in, rho_inf1, cp_inf1, mu_inf1, nu_inf1, k_inf1, alpha_inf1, Pr_inf1, beta_inf1)
 
             ' Uses beta = 1/T_in. Abs keeps Ra positive when the surface is warmer than the air.
-            Ra = 9.81 / T_in * Math.Abs(T_in - T_F1_last) * D ^ 3 / (nu_inf1 * alpha_inf1)
+            Ra = 9.81 / T_in * Math.Abs(T_in - T_F_last) * D ^ 3 / (nu_inf1 * alpha_inf1)
             Nu_free = 2 + 0.589 * Ra ^ (1 / 4) / (1 + (0.469 / Pr_inf1) ^ (9 / 16)) ^ (4 / 9)
             h_c1 = Nu_free * k_inf1 / D
 
@@ -134,10 +134,10 @@ Public Class MainForm
         '2 - Forced Convection
 
         iter = 0
-        T_F1_last = 0
-        Do While Math.Abs(T_F1_last - T_F2) > 1 And iter < max_iter
-            T_F1_last = T_F2
-            AirProps.Air(T_F1_last, rho_s2, cp_s2, mu_s2, nu_s2, k_s2, alpha_s2, Pr_s2, beta_s2)
+        T_F_last = 0
+        Do While Math.Abs(T_F_last - T_F2) > 1 And iter < max_iter
+            T_F_last = T_F2
+            AirProps.Air(T_F_last, rho_s2, cp_s2, mu_s2, nu_s2, k_s2, alpha_s2, Pr_s2, beta_s2)
             AirProps.Air(T_in, rho_inf2, cp_inf2, mu_inf2, nu_inf2, k_inf2, alpha_inf2, Pr_inf2, beta_inf2)
 
             Re = V_in * D / nu_inf2
@@ -175,12 +175,12 @@ Public Class MainForm
         End If
 
         iter = 0
-        T_F1_last = 0
+        T_F_last = 0
         '3 - Forced Convection with Beanie
 
-        Do While Math.Abs(T_F1_last - T_F3) > 1 And iter < max_iter
-            T_F1_last = T_F3
-            AirProps.Air(T_F1_last, rho_s3, cp_s3, mu_s3, nu_s3, k_s3, alpha_s3, Pr_s3, beta_s3)
+        Do While Math.Abs(T_F_last - T_F3) > 1 And iter < max_iter
+            T_F_last = T_F3
+            AirProps.Air(T_F_last, rho_s3, cp_s3, mu_s3, nu_s3, k_s3, alpha_s3, Pr_s3, beta_s3)
             AirProps.Air(T_in, rho_inf3, cp_inf3, mu_inf3, nu_inf3, k_inf3, alpha_inf3, Pr_inf3, beta_inf3)
 
             Re_b = V_in * D / nu_inf3
