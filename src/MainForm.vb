@@ -75,12 +75,8 @@ Public Class MainForm
         T_FC = 0
         max_iter = 25
 
-        ' With either box blank, the outputs keep their previous values.
-        If (AirTempTextBox.Text = "" Or AirSpeedTextBox.Text = "") Then 'if either box during runtime is blank just return and wait for text
-            Return
-        End If
-
-        ' Text such as "-" or "." passes the key filter but is no number, so it is treated as blank.
+        ' With either box blank, or holding text such as "-" or "." that passes the key filter but is
+        ' no number, the outputs keep their previous values.
         If Not (Double.TryParse(AirTempTextBox.Text, T_in) And Double.TryParse(AirSpeedTextBox.Text, V_in)) Then
             Return
         End If
